@@ -37,17 +37,17 @@ Public Class ColorManager
         Dim newColorTable As ProfessionalColorTable = Nothing
 
         Select Case selectedColor
-            Case AvailableColors.Grey
+            Case AvailableColors.Gold
                 newColorTable = New AlteredColorTable(Color.FromArgb(217, 208, 162))
-            Case AvailableColors.Purple
+            Case AvailableColors.Blue
                 newColorTable = New AlteredColorTable(Color.FromArgb(220, 216, 255))
-            Case AvailableColors.Olive
+            Case AvailableColors.Green
                 newColorTable = New AlteredColorTable(Color.FromArgb(187, 225, 147))
             Case AvailableColors.Aqua
                 newColorTable = New AlteredColorTable(Color.FromArgb(173, 219, 221))
-            Case AvailableColors.Plum
+            Case AvailableColors.Purple
                 newColorTable = New AlteredColorTable(Color.FromArgb(216, 198, 221))
-            Case AvailableColors.Default
+            Case AvailableColors.System
 
                 ' Code that would use the Operating System dependent coloring
                 newColorTable = New ApplicationProfessionalColorTable()
