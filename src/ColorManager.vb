@@ -28,7 +28,7 @@ Public Class ColorManager
         End Get
     End Property
     ''' <summary>
-    ''' Selects one of available colors for specific form (default or null is a profession color figure out by OS)
+    ''' Selects one of available colors for specific form (System is a profession color figure out by OS)
     ''' </summary>
     Public Shared Sub SetRenderer(ByVal selectedColor As AvailableColors)
 
